@@ -589,7 +589,7 @@ Read_IniFile_End:
 		str_write = ""
 		ini_file = FreeFile()
 		Try
-			FileOpen(ini_file, "FCTool.ini", OpenMode.Output)
+			FileOpen(ini_file, file_name, OpenMode.Output)
 		Catch
 			Make_IniFile = False
 			GoTo Make_IniFile_End

@@ -710,7 +710,7 @@ Partial Friend Class Form1
 		DecimalToolStripMenuItem.Checked = False
 		HexToolStripMenuItem.Checked = True
 		ini_par.Value_form = "HEX"
-		Write_IniFile("FCTool.ini", ini_par)
+		Write_IniFile("FCtool.ini", ini_par)
 		disp_rg(command_rg)
 		disp_exposure(rs_par.PAR_SVAL)
 	End Sub
@@ -719,7 +719,7 @@ Partial Friend Class Form1
 		DecimalToolStripMenuItem.Checked = True
 		HexToolStripMenuItem.Checked = False
 		ini_par.Value_form = "DECIMAL"
-		Write_IniFile("FCTool.ini", ini_par)
+		Write_IniFile("FCtool.ini", ini_par)
 		disp_rg(command_rg)
 		disp_exposure(rs_par.PAR_SVAL)
 	End Sub
