@@ -149,8 +149,8 @@ Partial Friend Class Form1
 					command_rg.PAR_VRT = Mid(.com_data, 8, 2)
 					command_rg.PAR_VRB = Mid(.com_data, 10, 2)
 					command_rg.RAR_OFS = Mid(.com_data, 12, 2)
-					command_rg.RAR_EGP1 = Mid(.com_data, 13, 1)
-					command_rg.RAR_EGP2 = Mid(.com_data, 14, 1)
+					command_rg.RAR_EGP1 = Mid(.com_data, 14, 1)
+					command_rg.RAR_EGP2 = Mid(.com_data, 15, 1)
 				Else
 					Call err_dialog1(2)
 				End If

@@ -850,7 +850,7 @@ Partial Friend Class Form1
 			send1 = "A" & Text_SUP.Text & ".."
 			command_wg(send1)
 			send_delay()
-			command_ra()
+			ra_par = command_ra()
 			disp_ra(ra_par)
 		End If
 	End Sub

@@ -174,6 +174,56 @@ Partial Friend Class Form1
         disp_rg(command_rg())
     End Sub
 
+    Private Sub Button_VRB_UP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_VRB_UP.Click
+        Dim str2 As String
+        Dim str_vrb As String
+        Dim vrb As Short
+
+        str_vrb = ""
+
+        If Text_VRB.Text = "-" Then Exit Sub
+
+        If Text_VRB.Text = "FF" Then
+            vrb = 255
+            str_vrb = "FF"
+        Else
+            vrb = Val("&h" & Text_VRB.Text) + 1
+            str_vrb = Hex(vrb)
+            If Len(str_vrb) = 1 Then str_vrb = "0" & str_vrb
+            Text_VRB.Text = str_vrb
+        End If
+
+        str2 = "G..." & str_vrb & "."
+        command_wg(str2)
+        send_delay()
+        disp_rg(command_rg())
+    End Sub
+
+    Private Sub Button_VRB_DN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_VRB_DN.Click
+        Dim str2 As String
+        Dim str_vrb As String
+        Dim vrb As Short
+
+        str_vrb = ""
+
+        If Text_VRB.Text = "-" Then Exit Sub
+
+        If Val("&h" & Text_VRB.Text) = 0 Then
+            vrb = 0
+            str_vrb = "00"
+        Else
+            vrb = Val("&h" & Text_VRB.Text) - 1
+            str_vrb = Hex(vrb)
+            If Len(str_vrb) = 1 Then str_vrb = "0" & str_vrb
+            Text_VRB.Text = str_vrb
+        End If
+
+        str2 = "G..." & str_vrb & "."
+        command_wg(str2)
+        send_delay()
+        disp_rg(command_rg())
+    End Sub
+
     Private Sub Button_SUP_DN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_SUP_DN.Click
         Dim str2 As String
         Dim str_sup As String
@@ -327,15 +377,15 @@ Partial Friend Class Form1
     Private Sub CRToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CRToolStripMenuItem.Click
 
         ' FLAG_CTRL must be set before ShowDialog, because it picks which flag set the form edits:
-        ' 0 here, 1 for the FR item.
-        form_par.FLAG_CTRL = 0
+        ' 1 here, 0 for the FR item.
+        form_par.FLAG_CTRL = 1
         Form_MFset.ShowDialog()
 
     End Sub
 
     Private Sub FRFlagsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FRFlagsToolStripMenuItem.Click
 
-        form_par.FLAG_CTRL = 1
+        form_par.FLAG_CTRL = 0
         Form_MFset.ShowDialog()
 
     End Sub
