@@ -47,7 +47,7 @@ Partial Class Form_CamID
         '
         Me.Button_Write.Location = New System.Drawing.Point(180, 5)
         Me.Button_Write.Name = "Button_Write"
-        Me.Button_Write.Size = New System.Drawing.Size(63, 20)
+        Me.Button_Write.Size = New System.Drawing.Size(63, 22)
         Me.Button_Write.TabIndex = 2
         Me.Button_Write.Text = "WRITE"
         Me.Button_Write.UseVisualStyleBackColor = True
@@ -56,7 +56,7 @@ Partial Class Form_CamID
         '
         Me.Button_Close.Location = New System.Drawing.Point(180, 37)
         Me.Button_Close.Name = "Button_Close"
-        Me.Button_Close.Size = New System.Drawing.Size(63, 20)
+        Me.Button_Close.Size = New System.Drawing.Size(63, 22)
         Me.Button_Close.TabIndex = 4
         Me.Button_Close.Text = "CLOSE"
         Me.Button_Close.UseVisualStyleBackColor = True
@@ -66,14 +66,14 @@ Partial Class Form_CamID
         Me.Label_change.Font = New System.Drawing.Font("MS UI Gothic", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label_change.Location = New System.Drawing.Point(10, 21)
         Me.Label_change.Name = "Label_change"
-        Me.Label_change.Size = New System.Drawing.Size(21, 13)
+        Me.Label_change.Size = New System.Drawing.Size(18, 13)
         Me.Label_change.TabIndex = 5
         Me.Label_change.Text = "*"
         '
         'Form_CamID
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(255, 67)
         Me.Controls.Add(Me.Label_change)
         Me.Controls.Add(Me.Button_Close)

@@ -51,7 +51,7 @@ Partial Class Form_MFset
         '
         Me.Button_Close.Location = New System.Drawing.Point(375, 31)
         Me.Button_Close.Name = "Button_Close"
-        Me.Button_Close.Size = New System.Drawing.Size(63, 20)
+        Me.Button_Close.Size = New System.Drawing.Size(63, 22)
         Me.Button_Close.TabIndex = 3
         Me.Button_Close.Text = "CLOSE"
         Me.Button_Close.UseVisualStyleBackColor = True
@@ -60,7 +60,7 @@ Partial Class Form_MFset
         '
         Me.Button1.Location = New System.Drawing.Point(375, 5)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(63, 20)
+        Me.Button1.Size = New System.Drawing.Size(63, 22)
         Me.Button1.TabIndex = 4
         Me.Button1.Text = "WRITE"
         Me.Button1.UseVisualStyleBackColor = True
@@ -77,7 +77,7 @@ Partial Class Form_MFset
         'Form_MFset
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(447, 69)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label_Change)

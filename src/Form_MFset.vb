@@ -42,7 +42,7 @@ Partial Public Class Form_MFset
     Private Sub Button_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Close.Click
         Form1.FlagOperationToolStripMenuItem.Checked = False
         remove_controls()
-        Me.Visible = False
+        Me.Close()
     End Sub
 
     Private Sub make_controls(ByVal x_pos As Integer, ByVal y_pos As Integer)
