@@ -1,7 +1,7 @@
 ' Camera stand-in: the camera is a device and is not rebuilt here. This plain stand-in opens the
 ' serial port path it is given and answers the frames of ../shared/PROTOCOL.md from its own state:
 ' writes (G, A, S, WMF, WMC, WID, LA..LF, WA..WF) change what the reads return, SID and SMC are
-' acknowledged, anything else gets NAK. It is a camera with menu/flags, an ID and EGP.
+' stored, anything else gets NAK. It is a camera with menu/flags, an ID and EGP.
 Imports System.Collections.Generic
 Imports System.IO.Ports
 
@@ -38,6 +38,9 @@ Public Class Camera
     Public ID As String = "CAM-01"
     Public TH As String = "0001000200040008001000200040008001000200"
     Public TL As String = "0002000400080010002000400080010002000400"
+    ''' <summary>What SMC and SID last stored in the camera.</summary>
+    Public Stored As Settings
+    Public StoredID As String
 
     Public Sub New()
         For Each c As Char In "ABCDEF"
@@ -63,7 +66,12 @@ Public Class Camera
             Case "RID" : Return "RID" & ID
             Case "RTH" : Return "TH" & TH
             Case "RTL" : Return "TL" & TL
-            Case "SID", "SMC" : Return ""
+            Case "SMC"
+                Stored = Current.Copy()
+                Return ""
+            Case "SID"
+                StoredID = ID
+                Return ""
         End Select
         If cmd.Length = 7 AndAlso (cmd.StartsWith("WMF") Or cmd.StartsWith("WMC")) AndAlso IsHex(cmd.Substring(3)) Then
             If cmd(2) = "F"c Then MF = cmd.Substring(3).ToUpper() Else MC = cmd.Substring(3).ToUpper()
@@ -152,10 +160,12 @@ Public Class Camera
 
     ''' <summary>Answers every frame that arrives on the port until the port is closed.</summary>
     Public Sub Serve(ByVal port As SerialPort)
-        Do
+        Do While port.IsOpen
             Dim frame As String
             Try
                 frame = port.ReadTo(Chr(3))
+            Catch ex As TimeoutException
+                Continue Do
             Catch ex As Exception
                 Exit Do
             End Try
