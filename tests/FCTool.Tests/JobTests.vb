@@ -144,6 +144,15 @@ Public Class JobTests
                         Assert.Equal("S400", rig.Camera.Current.Sval())
                         Assert.Equal("4", f.SSW_Text.Text)
                         Assert.Equal("16", f.Label_Exp.Text)
+                        ' EXT ticked by the program (LOAD of a preset saved in switch mode) sets the controls up as a click does
+                        f.Combo_save.SelectedIndex = 1
+                        f.Button_save.PerformClick()
+                        Rig.Raise(f.Check_ext, "OnClick", EventArgs.Empty)
+                        f.Combo_load.SelectedIndex = 1
+                        f.Button_load.PerformClick()
+                        f.Value_ctrl(1).PerformClick()
+                        Assert.Equal("S500", rig.Camera.Current.Sval())
+                        Assert.Equal("32", f.Label_Exp.Text)
                         f.Option_nH.Checked = True
                         Assert.Equal("0064", rig.Camera.Current.Sval())
                         Rig.Drag(f.HScroll1(2), 300)
@@ -151,6 +160,11 @@ Public Class JobTests
                         Assert.Equal("300", f.Label_Exp.Text)
                         Rig.Raise(f.Check_ext, "OnClick", EventArgs.Empty)
                         Assert.Equal("I", rig.Camera.Current.Exposure)
+                        ' and unticked by the program (REFRESH finds the camera internal) locks SW and nH
+                        Rig.Raise(f.Check_ext, "OnClick", EventArgs.Empty)
+                        rig.Camera.Current.Exposure = "I"
+                        f.Command1.PerformClick()
+                        Assert.False(f.Check_ext.Checked Or f.Option_SW.Enabled Or f.Option_nH.Enabled)
                     End Sub)
         End Using
     End Sub
