@@ -59,7 +59,7 @@ Partial Friend Class Form1
 			result_com_open = (com_open(bps, port_no).Result)
 			If result_com_open Then
 				With send_data("RV")
-					result_RV = .com_err.Result
+					result_RV = .com_err.Result And Len(.com_data) > 0
 					If .com_err.Result And Len(.com_data) > 0 Then
 					Else
 						Call com_close()

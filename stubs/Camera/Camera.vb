@@ -41,6 +41,8 @@ Public Class Camera
     ''' <summary>What SMC and SID last stored in the camera.</summary>
     Public Stored As Settings
     Public StoredID As String
+    ''' <summary>Commands the camera answers with NAK, as it does a command it does not take.</summary>
+    Public Refused As New List(Of String)
 
     Public Sub New()
         For Each c As Char In "ABCDEF"
@@ -50,7 +52,7 @@ Public Class Camera
 
     ''' <summary>Answers one command (the text between STX and ETX) with a whole reply frame.</summary>
     Public Function Answer(ByVal cmd As String) As String
-        Dim data As String = Reply(cmd)
+        Dim data As String = If(Refused.Contains(cmd), Nothing, Reply(cmd))
         If data Is Nothing Then Return Chr(2) & Chr(21) & Chr(3)
         Return Chr(2) & Chr(6) & data & Chr(3)
     End Function

@@ -31,10 +31,19 @@ Public Class JobTests
             rig.Run(Sub(f) Assert.Equal("MODEL : STANDIN", f.Label_Model.Text), Rig.Ini(com:=2),
                     {Rig.Click("OK"), Rig.Click("OK"),
                      Sub(c)
+                         rig.Camera.Refused.Add("RV")
                          CType(c, Comset).Combo_Port.SelectedIndex = 0
+                         Rig.ButtonOf(c, "OK").PerformClick()
+                     End Sub,
+                     Rig.Click("RETRY"),
+                     Sub(c)
+                         rig.Camera.Refused.Clear()
                          Rig.ButtonOf(c, "OK").PerformClick()
                      End Sub})
             Assert.Contains("COM2: Port open Error !", rig.Answered(1))
+            ' a camera that answers RV with NAK is no camera: RETRY goes back to Comset
+            Assert.Contains("No camera found !", rig.Answered(3))
+            Assert.StartsWith("FCTool (COM settings)|", rig.Answered(4))
             Assert.Contains("ComPort=COM1", rig.IniText())
         End Using
     End Sub
