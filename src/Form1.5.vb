@@ -533,33 +533,36 @@ Partial Friend Class Form1
 		
 		If cam_par.MF_ENBL = True Then
 			gtat = send_data("RMF")
-			' Characters 6..9 of the reply hold the register as four hex digits.
-			msf = Mid(gtat.com_data, 6, 4)
+			' A failed or refused read writes nothing, so the other bits of the register are kept.
+			If gtat.com_err.Result And Len(gtat.com_data) > 0 Then
+				' Characters 6..9 of the reply hold the register as four hex digits.
+				msf = Mid(gtat.com_data, 6, 4)
 			
-			wdata = CInt(Val("&h" & msf))
+				wdata = CInt(Val("&h" & msf))
 			
-			If Combo_AGC.SelectedIndex = 1 Then
+				If Combo_AGC.SelectedIndex = 1 Then
 				
-				' This is a read-modify-write, so the other bits of the register are kept. For
-				' example 0123 with auto becomes 8123, and with manual it becomes 0123.
-				wdata = wdata Or &H8000&
-			Else
-				wdata = wdata And &H7FFF&
+					' This is a read-modify-write, so the other bits of the register are kept. For
+					' example 0123 with auto becomes 8123, and with manual it becomes 0123.
+					wdata = wdata Or &H8000&
+				Else
+					wdata = wdata And &H7FFF&
+				End If
+			
+				send1 = Hex(wdata)
+			
+				' Hex() drops leading zeros, so the value is padded back to the four digits the write
+				' expects. For example "1A" becomes "001A".
+				If Len(send1) = 1 Then
+					send1 = "000" & send1
+				ElseIf Len(send1) = 2 Then 
+					send1 = "00" & send1
+				ElseIf Len(send1) = 3 Then 
+					send1 = "0" & send1
+				End If
+			
+				send_data("WMF" & send1)
 			End If
-			
-			send1 = Hex(wdata)
-			
-			' Hex() drops leading zeros, so the value is padded back to the four digits the write
-			' expects. For example "1A" becomes "001A".
-			If Len(send1) = 1 Then
-				send1 = "000" & send1
-			ElseIf Len(send1) = 2 Then 
-				send1 = "00" & send1
-			ElseIf Len(send1) = 3 Then 
-				send1 = "0" & send1
-			End If
-			
-			send_data("WMF" & send1)
 			
 			disp_fr(command_rfr)
 			disp_rg(command_rg)

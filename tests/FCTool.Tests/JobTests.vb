@@ -139,6 +139,11 @@ Public Class JobTests
                         Assert.Equal("M", rig.Camera.Current.Egp)
                         Assert.Equal("0000", rig.Camera.MF)
                         Assert.Equal("MGC:", f.Label_G.Text)
+                        ' a failed MF read writes nothing, so the other bits stay
+                        rig.Camera.MF = "0123"
+                        rig.Camera.Refused.Add("RMF")
+                        f.Combo_AGC.SelectedIndex = 1
+                        Assert.Equal("0123", rig.Camera.MF)
                     End Sub)
         End Using
     End Sub
