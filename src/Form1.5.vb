@@ -69,12 +69,12 @@ Partial Friend Class Form1
 		ElseIf Mid(rs_data.PAR_SVAL, 1, 4) <> "...." Then 
 			nH_enbl = True
 			ext_enbl = True
+			' Checking the box can run Check_ext_CheckStateChanged, which sends the stored shutter
+			' value, so the stored value becomes the camera's own first.
+			all_par.RAR_SHT_SET = rs_data
 			Check_ext.Checked = True
 			HScroll1(2).Enabled = True
 			Option_SW.Checked = False
-			' This can run Option_nH_CheckedChanged, which sends a command and calls disp_rs
-			' again.
-			Option_nH.Checked = True
 			ssw_hex = CInt(Val("&h" & Mid(rs_data.PAR_SVAL, 1, 4)))
 			SSW_Text.BackColor = System.Drawing.Color.LightGray
 			' A zero nH is replaced by nH_INI, so the slider and label never work from zero.
@@ -82,6 +82,9 @@ Partial Friend Class Form1
 				ssw_hex = nH_INI
 			End If
 			nH_value = CShort(ssw_hex)
+			' This can run Option_nH_CheckedChanged, which sends nH_value and calls disp_rs
+			' again, so nH_value is set to the camera's value first.
+			Option_nH.Checked = True
 		End If
 		
 		get_val = rs_data.PAR_SVAL

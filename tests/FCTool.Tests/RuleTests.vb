@@ -66,7 +66,9 @@ Public Class RuleTests
     <Fact>
     Public Sub Exposure_label_shows_off_the_table_value_or_nh()
         Using rig As New Rig()
+            rig.Camera.Current.Exposure = "N"
             rig.Run(Sub(f)
+                        rig.Camera.Current.Exposure = "I"
                         rig.Camera.Current.Digit = "0"
                         f.Command1.PerformClick()
                         Assert.Equal("OFF", f.Label_Exp.Text)
@@ -81,6 +83,13 @@ Public Class RuleTests
                         rig.Camera.Current.NH = "0200"
                         f.Command1.PerformClick()
                         Assert.Equal("512", f.Label_Exp.Text)
+                        Assert.Equal("0200", rig.Camera.Current.Sval())
+                        ' EXT ticked by REFRESH keeps the camera's nH value, not the one read at start
+                        Rig.Raise(f.Check_ext, "OnClick", EventArgs.Empty)
+                        rig.Camera.Current.Exposure = "N"
+                        rig.Camera.Current.NH = "0300"
+                        f.Command1.PerformClick()
+                        Assert.Equal("0300", rig.Camera.Current.Sval())
                     End Sub)
         End Using
     End Sub
