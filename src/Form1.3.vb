@@ -74,6 +74,7 @@ Partial Friend Class Form1
 				temp_str = all_par.RAR_SHT_SET.PAR_SVAL
 				temp_str = "S..." + temp_com + temp_str
 				Call command_ws(temp_str)
+				rs_par = command_rs()
 			End If
 			disp_exposure(rs_par.PAR_SVAL)
 		End If

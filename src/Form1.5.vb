@@ -718,7 +718,7 @@ Partial Friend Class Form1
 		ini_par.Value_form = "HEX"
 		Write_IniFile("FCtool.ini", ini_par)
 		disp_rg(command_rg)
-		disp_exposure(rs_par.PAR_SVAL)
+		disp_exposure(command_rs.PAR_SVAL)
 	End Sub
 	
 	Private Sub DecimalToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DecimalToolStripMenuItem.Click
@@ -727,7 +727,7 @@ Partial Friend Class Form1
 		ini_par.Value_form = "DECIMAL"
 		Write_IniFile("FCtool.ini", ini_par)
 		disp_rg(command_rg)
-		disp_exposure(rs_par.PAR_SVAL)
+		disp_exposure(command_rs.PAR_SVAL)
 	End Sub
 	
 	Private Sub Button_MGC_UP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_MGC_UP.Click

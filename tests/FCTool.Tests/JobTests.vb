@@ -329,6 +329,11 @@ Public Class JobTests
                         f.HexToolStripMenuItem.PerformClick()
                         Assert.Equal("H' 20", f.Gain_val.Text)
                         Assert.Equal("H' 0008", f.Label_Exp.Text)
+                        ' the exposure is redrawn from what the camera has now
+                        Rig.Raise(f.Check_ext, "OnClick", EventArgs.Empty)
+                        f.Value_ctrl(1).PerformClick()
+                        f.HexToolStripMenuItem.PerformClick()
+                        Assert.Equal("H' 0010", f.Label_Exp.Text)
                         Assert.Contains("ValForm=HEX", rig.IniText())
                         f.DecimalToolStripMenuItem.PerformClick()
                         Assert.Equal("32", f.Gain_val.Text)
