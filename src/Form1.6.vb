@@ -279,9 +279,9 @@ Partial Friend Class Form1
         Beep()
 
         If error_number = 1 Then
-            ' Str puts a leading space before a positive number, so Mid takes one digit. Index 2
-            ' gives " 3" and then "COM3".
-            Dialog_ComErr.Label1.Text = "COM" & VB.Mid(Str(Comset.Combo_Port.SelectedIndex + 1), 2, 1) & ": Port open Error ! "
+            ' Str puts a leading space before a positive number, so Mid drops it. Index 2 gives
+            ' " 3" and then "COM3"; index 9 gives "COM10".
+            Dialog_ComErr.Label1.Text = "COM" & VB.Mid(Str(Comset.Combo_Port.SelectedIndex + 1), 2) & ": Port open Error ! "
             Dialog_ComErr.Label2.Text = "CHECK: COM settings"
             Dialog_ComErr.Button_Retry.Text = "OK"
 
