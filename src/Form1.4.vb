@@ -60,7 +60,7 @@ Partial Friend Class Form1
 			If result_com_open Then
 				With send_data("RV")
 					result_RV = .com_err.Result And Len(.com_data) > 0
-					If .com_err.Result And Len(.com_data) > 0 Then
+					If result_RV Then
 					Else
 						Call com_close()
 						Call err_dialog1(2)
