@@ -145,12 +145,12 @@ Partial Friend Class Form1
 				result_com = .com_err.Result
 				If result_com And Len(.com_data) > 0 Then
 					command_rg.PAR_MGC = Mid(.com_data, 4, 2)
-					command_rg.RAR_AGC = Mid(.com_data, 6, 2)
+					command_rg.PAR_AGC = Mid(.com_data, 6, 2)
 					command_rg.PAR_VRT = Mid(.com_data, 8, 2)
 					command_rg.PAR_VRB = Mid(.com_data, 10, 2)
-					command_rg.RAR_OFS = Mid(.com_data, 12, 2)
-					command_rg.RAR_EGP1 = Mid(.com_data, 14, 1)
-					command_rg.RAR_EGP2 = Mid(.com_data, 15, 1)
+					command_rg.PAR_OFS = Mid(.com_data, 12, 2)
+					command_rg.PAR_EGP1 = Mid(.com_data, 14, 1)
+					command_rg.PAR_EGP2 = Mid(.com_data, 15, 1)
 				Else
 					Call err_dialog1(2)
 				End If
@@ -169,7 +169,7 @@ Partial Friend Class Form1
 				result_com = .com_err.Result
 				If result_com Then
 					command_ra.PAR_SUP = Mid(.com_data, 4, 2)
-					command_ra.RAR_WC = Mid(.com_data, 6, 2)
+					command_ra.PAR_WC = Mid(.com_data, 6, 2)
 					command_ra.PAR_GM = Mid(.com_data, 8, 1)
 				Else
 					Call err_dialog1(2)
@@ -193,7 +193,7 @@ Partial Friend Class Form1
 				result_com = .com_err.Result
 				If result_com And Len(.com_data) > 0 Then
 					command_rs.PAR_ASYC = Mid(.com_data, 4, 1)
-					command_rs.RAR_LOW = Mid(.com_data, 5, 1)
+					command_rs.PAR_LOW = Mid(.com_data, 5, 1)
 					command_rs.PAR_PART = Mid(.com_data, 6, 1)
 					command_rs.PAR_SVAL = Mid(.com_data, 7, 4)
 				Else
@@ -303,16 +303,16 @@ Partial Friend Class Form1
 				result_com = .com_err.Result
 				If result_com And Len(.com_data) > 0 Then
 
-					command_rt.RAR_RTL_SET.PAR_TL0 = Mid(.com_data, 5, 4)
-					command_rt.RAR_RTL_SET.PAR_TL1 = Mid(.com_data, 9, 4)
-					command_rt.RAR_RTL_SET.PAR_TL2 = Mid(.com_data, 13, 4)
-					command_rt.RAR_RTL_SET.PAR_TL3 = Mid(.com_data, 17, 4)
-					command_rt.RAR_RTL_SET.PAR_TL4 = Mid(.com_data, 21, 4)
-					command_rt.RAR_RTL_SET.PAR_TL5 = Mid(.com_data, 25, 4)
-					command_rt.RAR_RTL_SET.PAR_TL6 = Mid(.com_data, 29, 4)
-					command_rt.RAR_RTL_SET.PAR_TL7 = Mid(.com_data, P_LANGUAGE_P1, 4)
-					command_rt.RAR_RTL_SET.PAR_TL8 = Mid(.com_data, 37, 4)
-					command_rt.RAR_RTL_SET.PAR_TL9 = Mid(.com_data, 41, 4)
+					command_rt.PAR_RTL_SET.PAR_TL0 = Mid(.com_data, 5, 4)
+					command_rt.PAR_RTL_SET.PAR_TL1 = Mid(.com_data, 9, 4)
+					command_rt.PAR_RTL_SET.PAR_TL2 = Mid(.com_data, 13, 4)
+					command_rt.PAR_RTL_SET.PAR_TL3 = Mid(.com_data, 17, 4)
+					command_rt.PAR_RTL_SET.PAR_TL4 = Mid(.com_data, 21, 4)
+					command_rt.PAR_RTL_SET.PAR_TL5 = Mid(.com_data, 25, 4)
+					command_rt.PAR_RTL_SET.PAR_TL6 = Mid(.com_data, 29, 4)
+					command_rt.PAR_RTL_SET.PAR_TL7 = Mid(.com_data, P_LANGUAGE_P1, 4)
+					command_rt.PAR_RTL_SET.PAR_TL8 = Mid(.com_data, 37, 4)
+					command_rt.PAR_RTL_SET.PAR_TL9 = Mid(.com_data, 41, 4)
 				Else
 					Call err_dialog1(2)
 				End If
@@ -739,10 +739,10 @@ Write_IniFile_End:
 			Text_MGC.Text = rg_parameter.PAR_MGC
 		End If
 		'RG_AGC
-		If rg_parameter.RAR_AGC = "" Then
+		If rg_parameter.PAR_AGC = "" Then
 			Text_AGC.Text = "-"
 		Else
-			Text_AGC.Text = rg_parameter.RAR_AGC
+			Text_AGC.Text = rg_parameter.PAR_AGC
 		End If
 		'PAR_VRT
 		If rg_parameter.PAR_VRT = "" Then
@@ -757,17 +757,17 @@ Write_IniFile_End:
 			Text_VRB.Text = rg_parameter.PAR_VRB
 		End If
 		'RG_OFS
-		Text_OFS.Text = rg_parameter.RAR_OFS
-		If rg_parameter.RAR_OFS = "" Then
+		Text_OFS.Text = rg_parameter.PAR_OFS
+		If rg_parameter.PAR_OFS = "" Then
 			Text_OFS.Text = "-"
 		Else
-			Text_OFS.Text = rg_parameter.RAR_OFS
+			Text_OFS.Text = rg_parameter.PAR_OFS
 		End If
 
 		'表示項目の塗分け
 		If cam_par.EGP_ENBL Then
 			' An EGP1 value starting with "A" selects AGC (index 1); anything else selects MGC.
-			If Mid(rg_parameter.RAR_EGP1, 1, 1) = "A" Then
+			If Mid(rg_parameter.PAR_EGP1, 1, 1) = "A" Then
 				Combo_AGC.SelectedIndex = 1
 			Else
 				Combo_AGC.SelectedIndex = 0
@@ -780,7 +780,7 @@ Write_IniFile_End:
 			If Combo_AGC.SelectedIndex = 1 Then
 
 				'AGC選択時の表示
-				g_value = rg_parameter.RAR_AGC
+				g_value = rg_parameter.PAR_AGC
 				Label_G.Text = "AGC:"
 				Combo_AGC.Text = "AGC"
 			Else
@@ -800,15 +800,15 @@ Write_IniFile_End:
 			' The camera sends hex text, so "&h" converts it: "1F" shows as 31. An empty value
 			' gives 0.
 			Gain_val.Text = CType(Val("&h" & g_value), String)
-			Ofs_val.Text = CType(Val("&h" & rg_parameter.RAR_OFS), String)
+			Ofs_val.Text = CType(Val("&h" & rg_parameter.PAR_OFS), String)
 		Else
 			Gain_val.Text = "H' " & g_value
-			Ofs_val.Text = "H' " & rg_parameter.RAR_OFS
+			Ofs_val.Text = "H' " & rg_parameter.PAR_OFS
 		End If
 		' The bars are always set from the hex value, whatever the display mode. The value must
 		' lie within each bar's Minimum and Maximum.
 		HScroll1(0).Value = CInt(Val("&h" & g_value))
-		HScroll1(1).Value = CInt(Val("&h" & rg_parameter.RAR_OFS))
+		HScroll1(1).Value = CInt(Val("&h" & rg_parameter.PAR_OFS))
 	End Sub
 
 #End Region

@@ -27,11 +27,11 @@ Partial Friend Class Form1
 		End If
 		
 		'HIGH LOW SETTING DISPLAY
-		If rs_data.RAR_LOW = "H" Then
+		If rs_data.PAR_LOW = "H" Then
 			Combo_Low.SelectedIndex = 0
 			Label_Mode2.Text = "HIGH"
 			Option_nH.Text = "nH"
-		ElseIf rs_data.RAR_LOW = "L" Then 
+		ElseIf rs_data.PAR_LOW = "L" Then 
 			Combo_Low.SelectedIndex = 1
 			Label_Mode2.Text = "LOW"
 			Option_nH.Text = "nV"
@@ -71,7 +71,7 @@ Partial Friend Class Form1
 			ext_enbl = True
 			' Checking the box can run Check_ext_CheckStateChanged, which sends the stored shutter
 			' value, so the stored value becomes the camera's own first.
-			all_par.RAR_SHT_SET = rs_data
+			all_par.PAR_SHT_SET = rs_data
 			Check_ext.Checked = True
 			HScroll1(2).Enabled = True
 			Option_SW.Checked = False
@@ -114,16 +114,16 @@ Partial Friend Class Form1
 		Text6(8).Text = shutter_tabl.PAR_RTH_SET.PAR_TH8
 		Text6(9).Text = shutter_tabl.PAR_RTH_SET.PAR_TH9
 		
-		Text7(0).Text = shutter_tabl.RAR_RTL_SET.PAR_TL0
-		Text7(1).Text = shutter_tabl.RAR_RTL_SET.PAR_TL1
-		Text7(2).Text = shutter_tabl.RAR_RTL_SET.PAR_TL2
-		Text7(3).Text = shutter_tabl.RAR_RTL_SET.PAR_TL3
-		Text7(4).Text = shutter_tabl.RAR_RTL_SET.PAR_TL4
-		Text7(5).Text = shutter_tabl.RAR_RTL_SET.PAR_TL5
-		Text7(6).Text = shutter_tabl.RAR_RTL_SET.PAR_TL6
-		Text7(7).Text = shutter_tabl.RAR_RTL_SET.PAR_TL7
-		Text7(8).Text = shutter_tabl.RAR_RTL_SET.PAR_TL8
-		Text7(9).Text = shutter_tabl.RAR_RTL_SET.PAR_TL9
+		Text7(0).Text = shutter_tabl.PAR_RTL_SET.PAR_TL0
+		Text7(1).Text = shutter_tabl.PAR_RTL_SET.PAR_TL1
+		Text7(2).Text = shutter_tabl.PAR_RTL_SET.PAR_TL2
+		Text7(3).Text = shutter_tabl.PAR_RTL_SET.PAR_TL3
+		Text7(4).Text = shutter_tabl.PAR_RTL_SET.PAR_TL4
+		Text7(5).Text = shutter_tabl.PAR_RTL_SET.PAR_TL5
+		Text7(6).Text = shutter_tabl.PAR_RTL_SET.PAR_TL6
+		Text7(7).Text = shutter_tabl.PAR_RTL_SET.PAR_TL7
+		Text7(8).Text = shutter_tabl.PAR_RTL_SET.PAR_TL8
+		Text7(9).Text = shutter_tabl.PAR_RTL_SET.PAR_TL9
 		
 	End Sub
 	Private Sub disp_ini()
@@ -474,10 +474,10 @@ Partial Friend Class Form1
 		Dim send1 As String
 		send1 = ""
 		If Combo_Low.SelectedIndex = 0 Then
-			rs_par.RAR_LOW = "H"
+			rs_par.PAR_LOW = "H"
 			send1 = "S.H.."
 		ElseIf Combo_Low.SelectedIndex = 1 Then 
-			rs_par.RAR_LOW = "L"
+			rs_par.PAR_LOW = "L"
 			send1 = "S.L.."
 		End If
 		

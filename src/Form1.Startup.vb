@@ -67,11 +67,11 @@ Partial Friend Class Form1
 				SSW_Text.Enabled = False
 				' A stored "0000" is replaced by "0100" so the nH mode never starts from zero.
 				' nH_value then becomes &h0100 = 256.
-				If all_par.RAR_SHT_SET.PAR_SVAL = "0000" Then
-					all_par.RAR_SHT_SET.PAR_SVAL = "0100"
+				If all_par.PAR_SHT_SET.PAR_SVAL = "0000" Then
+					all_par.PAR_SHT_SET.PAR_SVAL = "0100"
 				End If
-				nH_value = Val("&h" & all_par.RAR_SHT_SET.PAR_SVAL)
-				temp_str = all_par.RAR_SHT_SET.PAR_SVAL
+				nH_value = Val("&h" & all_par.PAR_SHT_SET.PAR_SVAL)
+				temp_str = all_par.PAR_SHT_SET.PAR_SVAL
 				temp_str = "S..." + temp_com + temp_str
 				Call command_ws(temp_str)
 				rs_par = command_rs()
@@ -98,20 +98,20 @@ Partial Friend Class Form1
 		com_data_ini.com_err.Error_code = 0
 
 		rg_par_ini.PAR_MGC = ""
-		rg_par_ini.RAR_AGC = ""
+		rg_par_ini.PAR_AGC = ""
 		rg_par_ini.PAR_VRT = ""
 		rg_par_ini.PAR_VRB = ""
-		rg_par_ini.RAR_OFS = ""
-		rg_par_ini.RAR_EGP1 = ""
-		rg_par_ini.RAR_EGP2 = ""
+		rg_par_ini.PAR_OFS = ""
+		rg_par_ini.PAR_EGP1 = ""
+		rg_par_ini.PAR_EGP2 = ""
 
 		rs_par_ini.PAR_ASYC = ""
-		rs_par_ini.RAR_LOW = ""
+		rs_par_ini.PAR_LOW = ""
 		rs_par_ini.PAR_PART = ""
 		rs_par_ini.PAR_SVAL = ""
 
 		ra_par_ini.PAR_SUP = ""
-		ra_par_ini.RAR_WC = ""
+		ra_par_ini.PAR_WC = ""
 		ra_par_ini.PAR_GM = ""
 
 		rth_par_ini.PAR_TH0 = ""
@@ -137,10 +137,10 @@ Partial Friend Class Form1
 		rtl_par_ini.PAR_TL9 = ""
 
 		rthl_par_ini.PAR_RTH_SET = rth_par_ini
-		rthl_par_ini.RAR_RTL_SET = rtl_par_ini
+		rthl_par_ini.PAR_RTL_SET = rtl_par_ini
 
 		all_par_ini.PAR_GAIN_SET = rg_par_ini
-		all_par_ini.RAR_SHT_SET = rs_par_ini
+		all_par_ini.PAR_SHT_SET = rs_par_ini
 		all_par_ini.PAR_ANLG_SET = ra_par_ini
 		all_par_ini.PAR_RTHL_SET.PAR_RTH_SET = rth_par_ini
 		all_par_ini.PAR_CR = ""
@@ -459,7 +459,7 @@ Partial Friend Class Form1
 		' replies.
 		st_load.PAR_GAIN_SET = command_rg()
 		st_load.PAR_ANLG_SET = command_ra()
-		st_load.RAR_SHT_SET = command_rs()
+		st_load.PAR_SHT_SET = command_rs()
 		st_load.PAR_RTHL_SET = command_rt()
 		st_load.PAR_ID = command_rid()
 		st_load.PAR_CR = command_rcr()
@@ -468,7 +468,7 @@ Partial Friend Class Form1
 	Public Sub st_disp(ByVal all_par As ALL_PARAMETER)
 		disp_rg(all_par.PAR_GAIN_SET)
 		disp_rt(all_par.PAR_RTHL_SET)
-		disp_rs(all_par.RAR_SHT_SET)
+		disp_rs(all_par.PAR_SHT_SET)
 		disp_ra(all_par.PAR_ANLG_SET)
 		disp_mf(all_par.PAR_CR, all_par.PAR_FR)
 		disp_id(all_par.PAR_ID)

@@ -224,7 +224,7 @@ Module Module_09
 
     Public Structure ALL_PARAMETER
         Public PAR_GAIN_SET As RG_PARAMETER
-        Public RAR_SHT_SET As RS_PARAMETER
+        Public PAR_SHT_SET As RS_PARAMETER
         Public PAR_ANLG_SET As RA_PARAMETER
         Public PAR_RTHL_SET As RTHL_PARAMETER
         Public PAR_CR As String
@@ -277,35 +277,35 @@ Module Module_09
 
     Public Structure MF_PARAMETER
         Public PAR_CR As String
-        Public RAR_FR As String
+        Public PAR_FR As String
     End Structure
 
     Public Structure RA_PARAMETER
         Public PAR_SUP As String
-        Public RAR_WC As String
+        Public PAR_WC As String
         Public PAR_GM As String
     End Structure
 
     Public Structure RG_PARAMETER
         Public PAR_MGC As String
-        Public RAR_AGC As String
+        Public PAR_AGC As String
         Public PAR_VRT As String
         Public PAR_VRB As String
-        Public RAR_OFS As String
-        Public RAR_EGP1 As String
-        Public RAR_EGP2 As String
+        Public PAR_OFS As String
+        Public PAR_EGP1 As String
+        Public PAR_EGP2 As String
     End Structure
 
     Public Structure RS_PARAMETER
         Public PAR_ASYC As String
-        Public RAR_LOW As String
+        Public PAR_LOW As String
         Public PAR_PART As String
         Public PAR_SVAL As String
     End Structure
 
     Public Structure RTHL_PARAMETER
         Public PAR_RTH_SET As RTH_PARAMETER
-        Public RAR_RTL_SET As RTL_PARAMETER
+        Public PAR_RTL_SET As RTL_PARAMETER
     End Structure
 
     Public Structure RTH_PARAMETER
