@@ -279,8 +279,7 @@ Partial Friend Class Form1
 				If result_com And Len(.com_data) > 0 Then
 
 					' The ten thresholds are 4-character fields from position 5 in steps of 4, so
-					' TH7 starts at 5 + 4*7 = 33, the value of P_LANGUAGE_P1. RTL uses the same
-					' layout.
+					' TH7 starts at 5 + 4*7 = 33. RTL uses the same layout.
 					command_rt.PAR_RTH_SET.PAR_TH0 = Mid(.com_data, 5, 4)
 					command_rt.PAR_RTH_SET.PAR_TH1 = Mid(.com_data, 9, 4)
 					command_rt.PAR_RTH_SET.PAR_TH2 = Mid(.com_data, 13, 4)
@@ -288,7 +287,7 @@ Partial Friend Class Form1
 					command_rt.PAR_RTH_SET.PAR_TH4 = Mid(.com_data, 21, 4)
 					command_rt.PAR_RTH_SET.PAR_TH5 = Mid(.com_data, 25, 4)
 					command_rt.PAR_RTH_SET.PAR_TH6 = Mid(.com_data, 29, 4)
-					command_rt.PAR_RTH_SET.PAR_TH7 = Mid(.com_data, P_LANGUAGE_P1, 4)
+					command_rt.PAR_RTH_SET.PAR_TH7 = Mid(.com_data, 33, 4)
 					command_rt.PAR_RTH_SET.PAR_TH8 = Mid(.com_data, 37, 4)
 					command_rt.PAR_RTH_SET.PAR_TH9 = Mid(.com_data, 41, 4)
 				Else
@@ -310,7 +309,7 @@ Partial Friend Class Form1
 					command_rt.PAR_RTL_SET.PAR_TL4 = Mid(.com_data, 21, 4)
 					command_rt.PAR_RTL_SET.PAR_TL5 = Mid(.com_data, 25, 4)
 					command_rt.PAR_RTL_SET.PAR_TL6 = Mid(.com_data, 29, 4)
-					command_rt.PAR_RTL_SET.PAR_TL7 = Mid(.com_data, P_LANGUAGE_P1, 4)
+					command_rt.PAR_RTL_SET.PAR_TL7 = Mid(.com_data, 33, 4)
 					command_rt.PAR_RTL_SET.PAR_TL8 = Mid(.com_data, 37, 4)
 					command_rt.PAR_RTL_SET.PAR_TL9 = Mid(.com_data, 41, 4)
 				Else

@@ -69,7 +69,7 @@ Partial Friend Class Form1
 		ElseIf Mid(rs_data.PAR_SVAL, 1, 4) <> "...." Then 
 			nH_enbl = True
 			ext_enbl = True
-			' Checking the box can run Check_ext_CheckStateChanged, which sends the stored shutter
+			' Checking the box can run Check_ext_CheckedChanged, which sends the stored shutter
 			' value, so the stored value becomes the camera's own first.
 			all_par.PAR_SHT_SET = rs_data
 			Check_ext.Checked = True
@@ -91,13 +91,13 @@ Partial Friend Class Form1
 		disp_exposure(get_val)
 		x = 0
 	End Sub
-	Private Sub disp_ra(ByVal rg_parameter As RA_PARAMETER)
+	Private Sub disp_ra(ByVal ra_parameter As RA_PARAMETER)
 		
 		' An empty SUP value is shown as "-".
-		If rg_parameter.PAR_SUP = "" Then
+		If ra_parameter.PAR_SUP = "" Then
 			Text_SUP.Text = "-"
 		Else
-			Text_SUP.Text = rg_parameter.PAR_SUP
+			Text_SUP.Text = ra_parameter.PAR_SUP
 		End If
 		
 	End Sub
@@ -652,7 +652,7 @@ Partial Friend Class Form1
 		
 	End Sub
 	
-	Private Sub Label9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label_info.Click
+	Private Sub Label_info_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label_info.Click
 		
 	End Sub
 	
@@ -776,7 +776,7 @@ Partial Friend Class Form1
 		send_delay()
 		disp_rg(command_rg)
 	End Sub
-	Private Sub Text_MGC_KeypPess(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text_MGC.KeyPress
+	Private Sub Text_MGC_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text_MGC.KeyPress
 		Dim KeyAscii As String
 		Dim send1, send_data1 As String
 		KeyAscii = e.KeyChar
@@ -790,7 +790,7 @@ Partial Friend Class Form1
 		End If
 	End Sub
 	
-	Private Sub Text_AGC_KeypPess(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text_AGC.KeyPress
+	Private Sub Text_AGC_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text_AGC.KeyPress
 		Dim KeyAscii As String
 		Dim send1, send_data1 As String
 		KeyAscii = e.KeyChar
@@ -805,7 +805,7 @@ Partial Friend Class Form1
 		End If
 	End Sub
 	
-	Private Sub Text_OFS_KeypPess(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text_OFS.KeyPress
+	Private Sub Text_OFS_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text_OFS.KeyPress
 		Dim KeyAscii As String
 		Dim send1, send_data1 As String
 		KeyAscii = e.KeyChar
@@ -818,7 +818,7 @@ Partial Friend Class Form1
 		End If
 	End Sub
 	
-	Private Sub Text_VRT_KeypPess(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text_VRT.KeyPress
+	Private Sub Text_VRT_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text_VRT.KeyPress
 		Dim KeyAscii As String
 		Dim send1, send_data1 As String
 		KeyAscii = e.KeyChar
@@ -831,7 +831,7 @@ Partial Friend Class Form1
 		End If
 	End Sub
 	
-	Private Sub Text_VRB_KeypPess(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text_VRB.KeyPress
+	Private Sub Text_VRB_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text_VRB.KeyPress
 		Dim KeyAscii As String
 		Dim send1, send_data1 As String
 		KeyAscii = e.KeyChar
@@ -845,7 +845,7 @@ Partial Friend Class Form1
 		
 	End Sub
 	
-	Private Sub Text_SUP_KeypPess(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text_SUP.KeyPress
+	Private Sub Text_SUP_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text_SUP.KeyPress
 		Dim KeyAscii As String
 		Dim send1, send_data1 As String
 		KeyAscii = e.KeyChar

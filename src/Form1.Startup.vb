@@ -18,7 +18,7 @@ Partial Friend Class Form1
 	''' and switches the controls to either the switch or the nH mode. Every shutter frame sent here
 	''' is 8 characters long.
 	''' </summary>
-	Private Sub Check_ext_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Check_ext.CheckedChanged
+	Private Sub Check_ext_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Check_ext.CheckedChanged
 		x = 0
 		Dim temp_com, temp_str As String
 		temp_com = ""

@@ -9,7 +9,7 @@ Public Class Form_CamID
     ''' <summary>
     ''' Any key except Enter marks the ID as changed.
     ''' </summary>
-    Private Sub Text_IDinfo_KeypPess(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text_IDinfo.KeyPress
+    Private Sub Text_IDinfo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text_IDinfo.KeyPress
         Dim old_ID As String
         Dim str As String
 

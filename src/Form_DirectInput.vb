@@ -23,7 +23,7 @@ Public Class Form_DirectInput
 
     End Sub
 
-    Private Sub Text_Command_KeypPess(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text_Direct_Command.KeyPress
+    Private Sub Text_Direct_Command_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text_Direct_Command.KeyPress
         Dim old_str As String
         Dim new_str As String
         Dim str As String
@@ -59,7 +59,7 @@ Public Class Form_DirectInput
 
     End Sub
 
-    Private Sub Text_Command_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Text_Direct_Command.TextChanged
+    Private Sub Text_Direct_Command_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Text_Direct_Command.TextChanged
 
     End Sub
 End Class

@@ -158,9 +158,9 @@ Partial Public Class Form_MFset
         ' of the reply are taken as the value. A reply that is too short cannot match and is
         ' handled as an error.
         coms_buf = Form1.send_data("R" + command_str_w)
-        Dim id_data_buf As String = Mid(coms_buf.com_data, 6, 4)
-        Form1.DebugData.Text = id_data_buf
-        If id_data_buf = data_ch4 Then
+        Dim flag_data_buf As String = Mid(coms_buf.com_data, 6, 4)
+        Form1.DebugData.Text = flag_data_buf
+        If flag_data_buf = data_ch4 Then
 
         Else
             MessageBox.Show("Flag data error !        ", "FCTool", MessageBoxButtons.OK, _
@@ -172,7 +172,7 @@ Partial Public Class Form_MFset
             Exit Sub
         End If
         ' The value shown is the one read back from the camera.
-        disp_flags(id_data_buf)
+        disp_flags(flag_data_buf)
 
         Label_Change.Text = " "
 
