@@ -63,13 +63,13 @@ Partial Friend Class Form1
 					If result_RV Then
 					Else
 						Call com_close()
-						Call err_dialog1(2)
+						Call err_dialog1(CON_CAM_ERR)
 
 						x = 0
 					End If
 				End With
 			Else
-				Call err_dialog1(1)
+				Call err_dialog1(CON_OPEN_ERR)
 				Call com_close()
 
 				x = 0
@@ -152,7 +152,7 @@ Partial Friend Class Form1
 					command_rg.PAR_EGP1 = Mid(.com_data, 14, 1)
 					command_rg.PAR_EGP2 = Mid(.com_data, 15, 1)
 				Else
-					Call err_dialog1(2)
+					Call err_dialog1(CON_CAM_ERR)
 				End If
 			End With
 		Loop Until result_com
@@ -172,7 +172,7 @@ Partial Friend Class Form1
 					command_ra.PAR_WC = Mid(.com_data, 6, 2)
 					command_ra.PAR_GM = Mid(.com_data, 8, 1)
 				Else
-					Call err_dialog1(2)
+					Call err_dialog1(CON_CAM_ERR)
 				End If
 			End With
 		Loop Until result_com
@@ -197,7 +197,7 @@ Partial Friend Class Form1
 					command_rs.PAR_PART = Mid(.com_data, 6, 1)
 					command_rs.PAR_SVAL = Mid(.com_data, 7, 4)
 				Else
-					Call err_dialog1(2)
+					Call err_dialog1(CON_CAM_ERR)
 				End If
 			End With
 		Loop Until result_com
@@ -291,7 +291,7 @@ Partial Friend Class Form1
 					command_rt.PAR_RTH_SET.PAR_TH8 = Mid(.com_data, 37, 4)
 					command_rt.PAR_RTH_SET.PAR_TH9 = Mid(.com_data, 41, 4)
 				Else
-					Call err_dialog1(2)
+					Call err_dialog1(CON_CAM_ERR)
 				End If
 			End With
 		Loop Until result_com
@@ -313,7 +313,7 @@ Partial Friend Class Form1
 					command_rt.PAR_RTL_SET.PAR_TL8 = Mid(.com_data, 37, 4)
 					command_rt.PAR_RTL_SET.PAR_TL9 = Mid(.com_data, 41, 4)
 				Else
-					Call err_dialog1(2)
+					Call err_dialog1(CON_CAM_ERR)
 				End If
 			End With
 		Loop Until result_com
@@ -372,7 +372,7 @@ Partial Friend Class Form1
 		result = ""
 
 		' Each command is framed as STX + command + ETX; "RV" goes out as 4 characters.
-		send_text = Chr(2) & sd & Chr(3)
+		send_text = Chr(CON_STX) & sd & Chr(CON_ETX)
 		Try
 			SerialPort1.Write(send_text)
 		Catch ex As Exception
@@ -388,7 +388,7 @@ Partial Friend Class Form1
 
 		' With ETX as the line end, ReadLine returns one framed reply. If no ETX arrives within
 		' ReadTimeout (1000 ms), it throws and the reply is reported as error code 2.
-		SerialPort1.NewLine = Chr(3)
+		SerialPort1.NewLine = Chr(CON_ETX)
 		'返信文字列の読み込み
 		Try
 			result = SerialPort1.ReadLine()
@@ -404,10 +404,10 @@ Partial Friend Class Form1
 		' ReadLine strips the Chr(3) terminator, so it is put back to restore the full frame.
 		' Position 1 is STX and position 2 is ACK or NAK; for example Chr(2) & Chr(6) & "..." &
 		' Chr(3).
-		txt_field = result & Chr(3)
+		txt_field = result & Chr(CON_ETX)
 
 		'返信コマンドの種類から、正常(Chr(6))/エラー(Chr(21))を判断
-		If Mid(txt_field, 2, 1) = Chr(21) Then
+		If Mid(txt_field, 2, 1) = Chr(CON_NAK) Then
 
 			' A NAK reply (Chr(21) in position 2) still sets Result to True, with Error_code 1 and
 			' empty data. Callers that also test Len(com_data) > 0 treat it as a failure. Callers
@@ -416,7 +416,7 @@ Partial Friend Class Form1
 			send_data.com_err.Error_code = 1
 			txt_field = vbNullString
 
-		ElseIf Len(txt_field) >= 3 And Mid(txt_field, 2, 1) = Chr(6) Then
+		ElseIf Len(txt_field) >= 3 And Mid(txt_field, 2, 1) = Chr(CON_ACK) Then
 
 			send_data.com_err.Result = True
 			send_data.com_err.Error_code = 0

@@ -165,8 +165,8 @@ Partial Friend Class Form1
 		Label_G.Visible = False
 		Labe_O.Visible = False
 
-		Form_CamID.Width = 261
-		Form_CamID.Height = 92
+		Form_CamID.Width = FORM_ID_WIDTH
+		Form_CamID.Height = FORM_ID_HIGHT
 		Combo_AGC.SelectedIndex = 0
 		Label_info.Text = "FCTool COM settings"
 		ini_par.Com_par.Com_baud = "9600"
@@ -195,9 +195,9 @@ Partial Friend Class Form1
 			ini_par = Read_IniFile("FCtool.ini")
 		End If
 
-		Me.Width = 203
+		Me.Width = FORM1_WIDTH_START
 		If P_LANGUAGE = 0 Then
-			Me.Height = 127
+			Me.Height = FORM1_HIGHT_START
 		Else
 			Me.Height = 135
 		End If
@@ -231,7 +231,7 @@ Partial Friend Class Form1
 		' only after that.
 		If command_rv() = False Then
 			Do
-				err_dialog1(2)
+				err_dialog1(CON_CAM_ERR)
 				com_close()
 				ini_par.Com_par = RS232C_port_set()
 				x = 0
@@ -303,20 +303,20 @@ Partial Friend Class Form1
 		Command10.Text = ini_par.Window_size
 		If ini_par.Window_size = "FULL" Then
 			If P_LANGUAGE = 0 Then
-				Me.Height = 418
+				Me.Height = FORM1_HIGHT_FULL
 			Else
 				Me.Height = 451
 			End If
 			Command10.Text = "COMPACT"
 		Else
 			If P_LANGUAGE = 0 Then
-				Me.Height = 214
+				Me.Height = FORM1_HIGHT_COMP
 			Else
 				Me.Height = 230
 			End If
 			Command10.Text = "FULL"
 		End If
-		Me.Width = 490
+		Me.Width = FORM1_WIDTH_FULL
 		Label_Version.Visible = False
 		Timer1.Enabled = True
 		If ini_par.Value_form = "HEX" Then
@@ -358,7 +358,7 @@ Partial Friend Class Form1
 		' The new size is written to the settings file at once, so it is kept on the next start.
 		If ini_par.Window_size = "FULL" Then
 			If P_LANGUAGE = 0 Then
-				Me.Height = 214
+				Me.Height = FORM1_HIGHT_COMP
 			Else
 				Me.Height = 230
 			End If
@@ -366,7 +366,7 @@ Partial Friend Class Form1
 			Command10.Text = "FULL"
 		Else
 			If P_LANGUAGE = 0 Then
-				Me.Height = 418
+				Me.Height = FORM1_HIGHT_FULL
 			Else
 				Me.Height = 451
 			End If

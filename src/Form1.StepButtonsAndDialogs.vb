@@ -278,14 +278,14 @@ Partial Friend Class Form1
 
         Beep()
 
-        If error_number = 1 Then
+        If error_number = CON_OPEN_ERR Then
             ' Str puts a leading space before a positive number, so Mid drops it. Index 2 gives
             ' " 3" and then "COM3"; index 9 gives "COM10".
             Dialog_ComErr.Label1.Text = "COM" & VB.Mid(Str(Comset.Combo_Port.SelectedIndex + 1), 2) & ": Port open Error ! "
             Dialog_ComErr.Label2.Text = "CHECK: COM settings"
             Dialog_ComErr.Button_Retry.Text = "OK"
 
-        ElseIf error_number = 2 Then
+        ElseIf error_number = CON_CAM_ERR Then
             Dialog_ComErr.Label1.Text = "No camera found !"
             Dialog_ComErr.Label2.Text = "CHECK: Cables and power"
             Dialog_ComErr.Button_Retry.Text = "RETRY"
