@@ -86,12 +86,12 @@ Partial Friend Class Form1
 #Region "命令関数"
 
 	Public Function command_rv() As Boolean
-		Dim sys_s As String
-		Dim sys_e As String
+		Dim sys_s As Integer
+		Dim sys_e As Integer
 		Dim model_name As String
 		Dim model_ver As String
-		Dim s As String
-		Dim e As String
+		Dim s As Integer
+		Dim e As Integer
 
 		model_name = ""
 		model_ver = ""
@@ -108,8 +108,8 @@ Partial Friend Class Form1
 					' The model name runs from after "SYS. " to the next space; the search starts
 					' at 3 to skip STX and ACK. With sys_s = 3 and the space at 11, Mid(data, 8,
 					' 3) is taken.
-					sys_e = InStr(CType(sys_s + 5, Integer), .com_data, " ", CompareMethod.Text)
-					model_name = Mid(.com_data, CType(sys_s + 5, Integer), CType(sys_e - sys_s - 5, Integer))
+					sys_e = InStr(sys_s + 5, .com_data, " ", CompareMethod.Text)
+					model_name = Mid(.com_data, sys_s + 5, sys_e - sys_s - 5)
 
 					' バージョン
 					s = InStr(sys_e, .com_data, "V", CompareMethod.Text)
@@ -326,7 +326,7 @@ Partial Friend Class Form1
 
 	'通信ポート初期化
 	Public Function com_open(ByRef BPS As Object, ByRef port_number As Object) As COM_ERROR
-		SerialPort1.BaudRate = CType(Str(BPS), Integer)
+		SerialPort1.BaudRate = BPS
 		SerialPort1.StopBits = IO.Ports.StopBits.One
 		SerialPort1.DataBits = 8
 		SerialPort1.Parity = IO.Ports.Parity.None
@@ -341,7 +341,7 @@ Partial Friend Class Form1
 			SerialPort1.Open()
 		Catch
 			com_open.Result = False
-			com_open.Error_code = CType(Err.Number, Short)
+			com_open.Error_code = Err.Number
 			Exit Function
 		End Try
 
@@ -486,7 +486,7 @@ send_data_2:
 			ElseIf Mid(str_line, 1, 8) = "ComPort=" Then
 
 				'ComPort項目のとき
-				port_tmp = CType(Val(Mid(str_line, 12, 1)), Integer)
+				port_tmp = Val(Mid(str_line, 12, 1))
 				x = port_tmp
 
 			ElseIf Mid(str_line, 1, 9) = "BaudRate=" Then
@@ -549,7 +549,7 @@ send_data_2:
 ' if a line starting with "[FCTool" was seen.
 Read_IniFile_End:
 		Read_IniFile.Com_par.Com_baud = str_sub
-		Read_IniFile.Com_par.Com_num = Val(port_tmp)
+		Read_IniFile.Com_par.Com_num = port_tmp
 		Read_IniFile.Window_size = win_mode
 		Read_IniFile.Value_form = val_mode
 		FileClose(ini_file)
@@ -644,13 +644,7 @@ Make_IniFile_End:
 		Dim LineCount As Integer
 		Dim str_line As String
 		Dim str_write As String
-		Dim str_key As String
-		Dim port_tmp As Integer
 		Dim ini_file As Integer
-
-		''デフォルト設定
-		str_key = "9600"
-		port_tmp = CType("1", Integer)
 
 		''ファイル操作用変数のデフォルト設定
 		str_write = ""
@@ -712,10 +706,10 @@ Write_IniFile_End:
 		Dim t_sec As Single
 
 		'遅延処理
-		t_sec = CType(DateAndTime.Timer, Single)
+		t_sec = DateAndTime.Timer
 		' This waits about one second while still pumping window messages. It ends early if Timer1
 		' is disabled.
-		While Timer1.Enabled And CType(t_sec + 1, Single) > DateAndTime.Timer
+		While Timer1.Enabled And t_sec + 1 > DateAndTime.Timer
 			System.Windows.Forms.Application.DoEvents()
 		End While
 

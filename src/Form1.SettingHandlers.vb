@@ -12,9 +12,7 @@ Partial Friend Class Form1
 	''' disp_exposure runs at the end, because it picks its branch from them.
 	''' </summary>
 	Private Sub disp_rs(ByVal rs_data As RS_PARAMETER)
-		Dim get_val As String
 		Dim ssw_hex As Integer
-		Dim num_val As Single
 		ssw_hex = 1
 		
 		'COMM.ASYC STATUS DISPLAY
@@ -87,8 +85,7 @@ Partial Friend Class Form1
 			Option_nH.Checked = True
 		End If
 		
-		get_val = rs_data.PAR_SVAL
-		disp_exposure(get_val)
+		disp_exposure(rs_data.PAR_SVAL)
 		x = 0
 	End Sub
 	Private Sub disp_ra(ByVal ra_parameter As RA_PARAMETER)
@@ -211,13 +208,11 @@ Partial Friend Class Form1
 	Private Sub Value_ctrl_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Value_ctrl.Click
 		
 		Dim Index As Short = Value_ctrl.GetIndex(eventSender)
-		Dim get_val As String
 		Dim ssw_hex As Integer
 		
 		Dim send_data1 As String
-		Dim rs_get_datas, rs_data As RS_PARAMETER
+		Dim rs_data As RS_PARAMETER
 		
-		rs_get_datas = rs_par_ini
 		rs_data = command_rs
 		
 		' Button 1 steps up and button 0 steps down. Both wrap within 0..9, so 9+1 gives 0 and 0-1
@@ -247,8 +242,7 @@ Partial Friend Class Form1
 	
 	Private Sub disp_exposure(ByVal sht_val As String)
 		
-		Dim vals, ssw_hex As Short
-		Dim get_val As String
+		Dim vals As Short
 		
 		
 		' vals is only filled for shutter-switch mode. Only that branch below reads it.
@@ -778,9 +772,8 @@ Partial Friend Class Form1
 	End Sub
 	Private Sub Text_MGC_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text_MGC.KeyPress
 		Dim KeyAscii As String
-		Dim send1, send_data1 As String
+		Dim send1 As String
 		KeyAscii = e.KeyChar
-		send_data1 = ""
 		' Only Enter sends, so typing never sends partial values.
 		If KeyAscii = vbCr Then
 			send1 = "G" & Text_MGC.Text & "...."
@@ -792,9 +785,8 @@ Partial Friend Class Form1
 	
 	Private Sub Text_AGC_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text_AGC.KeyPress
 		Dim KeyAscii As String
-		Dim send1, send_data1 As String
+		Dim send1 As String
 		KeyAscii = e.KeyChar
-		send_data1 = ""
 		If KeyAscii = vbCr Then
 			' Each field's position after "G" is set by the dots before it: AGC is second, VRT
 			' third, VRB fourth and OFS fifth.
@@ -807,9 +799,8 @@ Partial Friend Class Form1
 	
 	Private Sub Text_OFS_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text_OFS.KeyPress
 		Dim KeyAscii As String
-		Dim send1, send_data1 As String
+		Dim send1 As String
 		KeyAscii = e.KeyChar
-		send_data1 = ""
 		If KeyAscii = vbCr Then
 			send1 = "G...." & Text_OFS.Text
 			command_wg(send1)
@@ -820,9 +811,8 @@ Partial Friend Class Form1
 	
 	Private Sub Text_VRT_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text_VRT.KeyPress
 		Dim KeyAscii As String
-		Dim send1, send_data1 As String
+		Dim send1 As String
 		KeyAscii = e.KeyChar
-		send_data1 = ""
 		If KeyAscii = vbCr Then
 			send1 = "G.." & Text_VRT.Text & ".."
 			command_wg(send1)
@@ -833,9 +823,8 @@ Partial Friend Class Form1
 	
 	Private Sub Text_VRB_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text_VRB.KeyPress
 		Dim KeyAscii As String
-		Dim send1, send_data1 As String
+		Dim send1 As String
 		KeyAscii = e.KeyChar
-		send_data1 = ""
 		If KeyAscii = vbCr Then
 			send1 = "G..." & Text_VRB.Text & "."
 			command_wg(send1)
@@ -847,9 +836,8 @@ Partial Friend Class Form1
 	
 	Private Sub Text_SUP_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text_SUP.KeyPress
 		Dim KeyAscii As String
-		Dim send1, send_data1 As String
+		Dim send1 As String
 		KeyAscii = e.KeyChar
-		send_data1 = ""
 		If KeyAscii = vbCr Then
 			' The SUP value goes through the A command. ra_par is refreshed by command_ra before
 			' it is shown.

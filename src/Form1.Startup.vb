@@ -20,8 +20,7 @@ Partial Friend Class Form1
 	''' </summary>
 	Private Sub Check_ext_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Check_ext.CheckedChanged
 		x = 0
-		Dim temp_com, temp_str As String
-		temp_com = ""
+		Dim temp_str As String
 		temp_str = ""
 
 		If Check_ext.Checked = False Then
@@ -72,7 +71,7 @@ Partial Friend Class Form1
 				End If
 				nH_value = Val("&h" & all_par.PAR_SHT_SET.PAR_SVAL)
 				temp_str = all_par.PAR_SHT_SET.PAR_SVAL
-				temp_str = "S..." + temp_com + temp_str
+				temp_str = "S..." + temp_str
 				Call command_ws(temp_str)
 				rs_par = command_rs()
 			End If
@@ -377,10 +376,8 @@ Partial Friend Class Form1
 		Call Write_IniFile("FCtool.ini", ini_par)
 	End Sub
 	Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
-		Dim temp As Object
 		command_rv()
 		st_disp(st_load)
-		temp = 0
 	End Sub
 	Public Sub st_refresh()
 		command_rv()
@@ -392,8 +389,6 @@ Partial Friend Class Form1
 		End
 	End Sub
 	Private Sub HScroll1_Change(ByRef Index As Short, ByVal newScrollValue As Integer)
-		Dim temp_data As RG_PARAMETER
-		temp_data = rg_par_ini
 		Dim temp_str1, temp_str2 As String
 
 		Select Case Index

@@ -10,10 +10,8 @@ Public Class Form_CamID
     ''' Any key except Enter marks the ID as changed.
     ''' </summary>
     Private Sub Text_IDinfo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text_IDinfo.KeyPress
-        Dim old_ID As String
         Dim str As String
 
-        old_ID = ""
         str = e.KeyChar
 
         If str <> ChrW(13) Then Label_change.Text = " *"

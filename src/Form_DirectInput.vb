@@ -5,16 +5,12 @@ Public Class Form_DirectInput
     ''' </summary>
     Private Sub Button_Send_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Send.Click
         Dim new_str As String
-        Dim old_str As String
         Dim data As COM_RET
 
 
         new_str = ""
-        old_str = ""
 
         new_str = Text_Direct_Command.Text
-        old_str = new_str
-        Text_Direct_Command.Text = old_str
         data = Form1.send_data(new_str)
         Text_Response.Text = get_responce(data)
 
@@ -24,7 +20,6 @@ Public Class Form_DirectInput
     End Sub
 
     Private Sub Text_Direct_Command_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text_Direct_Command.KeyPress
-        Dim old_str As String
         Dim new_str As String
         Dim str As String
         Dim data As COM_RET
@@ -33,13 +28,10 @@ Public Class Form_DirectInput
         str = e.KeyChar
 
         new_str = ""
-        old_str = ""
 
         ' Enter does the same as SEND, so the two paths must stay in step.
         If str = ChrW(13) Then
             new_str = Text_Direct_Command.Text
-            old_str = new_str
-            Text_Direct_Command.Text = old_str
             data = Form1.send_data(new_str)
             Text_Response.Text = get_responce(data)
             If Check_Refresh.Checked Then Form1.st_refresh()

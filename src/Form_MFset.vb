@@ -94,13 +94,11 @@ Partial Public Class Form_MFset
 
     Public Sub Check_boxes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim i_cntr As Integer
-        Dim tmp_num As String
         Dim chk_box As CheckBox = CType(sender, CheckBox)
         Dim result_flag As String
 
         Dim current_flag_tmp As String = current_flag_data
 
-        tmp_num = Mid(chk_box.Name, 1, 2)
         ' "Chk_box3" has one digit and "Chk_box12" has two.
         If Len(chk_box.Name) = 8 Then
             i_cntr = Val(Mid(chk_box.Name, 8, 1))
