@@ -3,11 +3,6 @@ Option Explicit On
 Partial Friend Class Form1
 	Inherits System.Windows.Forms.Form
 
-	''' <summary>
-	''' The fields are Public, but the class is Friend, so they can be reached only from inside this
-	''' assembly. Because they are WithEvents, assigning a new control to one of these fields moves
-	''' every Handles-bound handler onto that control and detaches the old one.
-	''' </summary>
 	Public WithEvents _Text7_5 As System.Windows.Forms.TextBox
 	Public WithEvents _Text7_4 As System.Windows.Forms.TextBox
 	Public WithEvents _Text7_3 As System.Windows.Forms.TextBox
@@ -27,10 +22,6 @@ Partial Friend Class Form1
 	Public WithEvents Command10 As System.Windows.Forms.Button
 	Public WithEvents _HScroll1_1 As System.Windows.Forms.HScrollBar
 	Public WithEvents _HScroll1_0 As System.Windows.Forms.HScrollBar
-	''' <summary>
-	''' A Windows Forms timer raises Tick on the UI thread, so its handler can work with these
-	''' controls directly. A slow handler freezes the window while it runs.
-	''' </summary>
 	Public WithEvents Timer1 As System.Windows.Forms.Timer
 	Public WithEvents Command4 As System.Windows.Forms.Button
 	Public WithEvents Label10 As System.Windows.Forms.Label
@@ -63,11 +54,6 @@ Partial Friend Class Form1
 	Public WithEvents Label11 As System.Windows.Forms.Label
 	Public WithEvents Labe_O As System.Windows.Forms.Label
 	Public WithEvents Line1 As System.Windows.Forms.Label
-	''' <summary>
-	''' A compatibility control array raises one event for all of its members. The handler tells
-	''' them apart by calling GetIndex on the sender, so renumbering a member changes the index its
-	''' handler receives.
-	''' </summary>
 	Public WithEvents Combo3 As Microsoft.VisualBasic.Compatibility.VB6.ComboBoxArray
 	Public WithEvents Command2 As Microsoft.VisualBasic.Compatibility.VB6.ButtonArray
 	Public WithEvents Command5 As Microsoft.VisualBasic.Compatibility.VB6.ButtonArray

@@ -703,7 +703,7 @@ Partial Friend Class Form1
 	End Sub
 	
 	''' <summary>
-	''' The choice is written to FCTool.ini. Gain and exposure are both redrawn, since their text
+	''' The choice is written to FCtool.ini. Gain and exposure are both redrawn, since their text
 	''' depends on Value_form.
 	''' </summary>
 	Private Sub HexToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HexToolStripMenuItem.Click
