@@ -1,5 +1,5 @@
 ' Camera stand-in: the camera is a device and is not rebuilt here. This plain stand-in opens the
-' serial port path it is given and answers the frames of ../shared/PROTOCOL.md from its own state:
+' serial port path it is given and answers the camera's serial frames from its own state:
 ' writes (G, A, S, WMF, WMC, WID, LA..LF, WA..WF) change what the reads return, SID and SMC are
 ' stored, anything else (or a command in Refused) gets NAK. It is a camera with menu/flags, an
 ' ID and EGP.

@@ -1,4 +1,4 @@
-' The rules of Module_09 that the jobs rest on.
+' The rules of Module_09 that Form1Tests rest on.
 Public Class Module09Tests
 
     <Fact>

@@ -1,4 +1,4 @@
-' The rules and error paths that the jobs rest on: the settings file, send_data's branches, the
+' The rules and error paths that Form1Tests rest on: the settings file, send_data's branches, the
 ' exposure label, the flag editor's mismatch and a camera that does not answer.
 Imports System.IO
 

@@ -1,12 +1,12 @@
-' One short test a job (../shared/JOBS.md), through Form1 as the program starts it, against the
+' One short test for each thing the user does, through Form1 as the program starts it, against the
 ' camera stand-in.
 Imports System.IO
 
 <Collection("forms")>
-Public Class JobTests
+Public Class Form1Tests
 
     <Fact>
-    Public Sub Job01_first_start_asks_the_port_then_reads_and_shows_everything()
+    Public Sub First_start_asks_the_port_then_reads_and_shows_everything()
         Using rig As New Rig()
             rig.Run(Sub(f)
                         Assert.Equal("MODEL : STANDIN", f.Label_Model.Text)
@@ -26,7 +26,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job02_a_port_that_does_not_open_shows_the_error_and_goes_back_to_Comset()
+    Public Sub A_port_that_does_not_open_shows_the_error_and_goes_back_to_Comset()
         Using rig As New Rig()
             rig.Run(Sub(f) Assert.Equal("MODEL : STANDIN", f.Label_Model.Text), Rig.Ini(com:=2),
                     {Rig.Click("OK"), Rig.Click("OK"),
@@ -49,7 +49,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job03_show_settings_locks_port_speed_and_quit_while_open()
+    Public Sub Show_settings_locks_port_speed_and_quit_while_open()
         Using rig As New Rig()
             Dim locked As Boolean
             rig.Run(Sub(f)
@@ -67,7 +67,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job04_manual_gain_from_buttons_box_and_bar()
+    Public Sub Manual_gain_from_buttons_box_and_bar()
         Using rig As New Rig()
             rig.Run(Sub(f)
                         f.Button_MGC_UP.PerformClick()
@@ -83,7 +83,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job05_agc_level_vrt_and_vrb_go_to_their_fields()
+    Public Sub Agc_level_vrt_and_vrb_go_to_their_fields()
         Using rig As New Rig()
             rig.Run(Sub(f)
                         f.Button_AGC_UP.PerformClick()
@@ -98,7 +98,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job06_offset_from_buttons_box_and_bar()
+    Public Sub Offset_from_buttons_box_and_bar()
         Using rig As New Rig()
             rig.Run(Sub(f)
                         f.Button_OFS_UP.PerformClick()
@@ -114,7 +114,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job07_suppression_is_written_and_read_back()
+    Public Sub Suppression_is_written_and_read_back()
         Using rig As New Rig()
             rig.Run(Sub(f)
                         f.Button_SUP_UP.PerformClick()
@@ -127,7 +127,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job08_agc_choice_sets_egp_and_bit_15()
+    Public Sub Agc_choice_sets_egp_and_bit_15()
         Using rig As New Rig()
             rig.Run(Sub(f)
                         f.Combo_AGC.SelectedIndex = 1
@@ -149,7 +149,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job09_exposure_control_switch_and_nh_modes()
+    Public Sub Exposure_control_switch_and_nh_modes()
         Using rig As New Rig()
             rig.Run(Sub(f)
                         Rig.Raise(f.Check_ext, "OnClick", EventArgs.Empty)
@@ -184,7 +184,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job10_mode_combos_write_and_labels_follow()
+    Public Sub Mode_combos_write_and_labels_follow()
         Using rig As New Rig()
             rig.Run(Sub(f)
                         f.Combo_Async.SelectedIndex = 1
@@ -197,7 +197,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job11_presets_save_and_load()
+    Public Sub Presets_save_and_load()
         Using rig As New Rig()
             rig.Run(Sub(f)
                         f.Button_MGC_UP.PerformClick()
@@ -216,7 +216,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job12_menu_button_flips_bit_0()
+    Public Sub Menu_button_flips_bit_0()
         Using rig As New Rig()
             rig.Run(Sub(f)
                         f.Button_Menu.PerformClick()
@@ -230,7 +230,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job13_test_pattern_flips_bit_2()
+    Public Sub Test_pattern_flips_bit_2()
         Using rig As New Rig()
             rig.Run(Sub(f)
                         f.TestPaternToolStripMenuItem.PerformClick()
@@ -244,7 +244,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job14_flag_editor_writes_cr_and_fr_and_opens_again()
+    Public Sub Flag_editor_writes_cr_and_fr_and_opens_again()
         Using rig As New Rig()
             Dim titles As New List(Of String)
             Dim edit = Function(bit As Integer) As Action(Of Form)
@@ -271,7 +271,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job15_camera_id_is_written_and_shown()
+    Public Sub Camera_id_is_written_and_shown()
         Using rig As New Rig()
             rig.Run(Sub(f)
                         rig.Answer(Sub(c)
@@ -287,7 +287,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job16_store_in_camera_after_confirming()
+    Public Sub Store_in_camera_after_confirming()
         Using rig As New Rig()
             rig.Run(Sub(f)
                         rig.Answer(Rig.Click("OK"), Rig.Click("Cancel"), Rig.Click("OK"))
@@ -302,7 +302,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job17_direct_input_sends_and_shows_the_reply()
+    Public Sub Direct_input_sends_and_shows_the_reply()
         Using rig As New Rig()
             rig.Run(Sub(f)
                         f.DirectInputToolStripMenuItem.PerformClick()
@@ -323,7 +323,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job18_hex_and_decimal_redraw_and_are_kept()
+    Public Sub Hex_and_decimal_redraw_and_are_kept()
         Using rig As New Rig()
             rig.Run(Sub(f)
                         f.HexToolStripMenuItem.PerformClick()
@@ -343,7 +343,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job19_window_size_switches_and_is_kept()
+    Public Sub Window_size_switches_and_is_kept()
         Using rig As New Rig()
             rig.Run(Sub(f)
                         f.Command10.PerformClick()
@@ -358,7 +358,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job20_refresh_reads_everything_again()
+    Public Sub Refresh_reads_everything_again()
         Using rig As New Rig()
             rig.Run(Sub(f)
                         rig.Camera.Current.Gain(0) = "44"
@@ -371,7 +371,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job21_full_view_shows_the_threshold_tables()
+    Public Sub Full_view_shows_the_threshold_tables()
         Using rig As New Rig()
             rig.Run(Sub(f)
                         Assert.Equal(418, f.Height)
@@ -383,7 +383,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job22_about_shows_the_version()
+    Public Sub About_shows_the_version()
         Using rig As New Rig()
             rig.Run(Sub(f)
                         rig.Answer(Rig.Click("OK"))
@@ -394,7 +394,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job23_exit_ends_the_program()
+    Public Sub Exit_ends_the_program()
         Using rig As New Rig()
             File.WriteAllText("FCtool.ini", Rig.Ini())
             Dim program As Process = Process.Start(New ProcessStartInfo("mono", """" & GetType(Form1).Assembly.Location & """") With {.UseShellExecute = False})
