@@ -23,7 +23,7 @@ Partial Class Form_MFset
         Me.PictureBox1 = New System.Windows.Forms.PictureBox
         Me.Label_Title = New System.Windows.Forms.Label
         Me.Button_Close = New System.Windows.Forms.Button
-        Me.Button1 = New System.Windows.Forms.Button
+        Me.Button_Write = New System.Windows.Forms.Button
         Me.Label_Change = New System.Windows.Forms.Label
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -56,14 +56,14 @@ Partial Class Form_MFset
         Me.Button_Close.Text = "CLOSE"
         Me.Button_Close.UseVisualStyleBackColor = True
         '
-        'Button1
+        'Button_Write
         '
-        Me.Button1.Location = New System.Drawing.Point(375, 5)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(63, 22)
-        Me.Button1.TabIndex = 4
-        Me.Button1.Text = "WRITE"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.Button_Write.Location = New System.Drawing.Point(375, 5)
+        Me.Button_Write.Name = "Button_Write"
+        Me.Button_Write.Size = New System.Drawing.Size(63, 22)
+        Me.Button_Write.TabIndex = 4
+        Me.Button_Write.Text = "WRITE"
+        Me.Button_Write.UseVisualStyleBackColor = True
         '
         'Label_Change
         '
@@ -81,7 +81,7 @@ Partial Class Form_MFset
         Me.ClientSize = New System.Drawing.Size(447, 69)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label_Change)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.Button_Write)
         Me.Controls.Add(Me.Button_Close)
         Me.Controls.Add(Me.Label_Title)
         Me.Controls.Add(Me.PictureBox1)
@@ -99,6 +99,6 @@ Partial Class Form_MFset
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents Label_Title As System.Windows.Forms.Label
     Friend WithEvents Button_Close As System.Windows.Forms.Button
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button_Write As System.Windows.Forms.Button
     Friend WithEvents Label_Change As System.Windows.Forms.Label
 End Class
