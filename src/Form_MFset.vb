@@ -134,7 +134,7 @@ Partial Public Class Form_MFset
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Write.Click
+    Private Sub Button_Write_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Write.Click
         Dim coms_buf As COM_RET
         Dim data_ch4 As String = ""
         Dim current_flag_tmp As String
