@@ -13,7 +13,7 @@ Public Class Comset
     End Sub
 
     Private Sub Command_quit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command_quit.Click
-        Form1.Close()
+        Form1.Dispose()
         End
     End Sub
 End Class
